@@ -95,6 +95,16 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
+    Friend ReadOnly Property PictureJ() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("PictureJ", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
     Friend ReadOnly Property PictureK() As System.Drawing.Bitmap
         Get
             Dim obj As Object = ResourceManager.GetObject("@cl75", resourceCulture)

@@ -173,6 +173,11 @@ Partial Public Class MainForm2
         End Try
     End Sub
 
+    Private Sub ShockwaveFlash1_FlashCall(sender As Object, e As AxShockwaveFlashObjects.FlashCallEventArgs)
+        ' What the movie sends out is shown in the status label.
+        StatusLabel.Text = e.request
+    End Sub
+
     Private Sub CloseToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CloseMenuItem.Click
         ' The last remaining tab is never closed.
         If PageTabs.TabPages.Count <> 1 Then

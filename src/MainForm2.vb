@@ -92,8 +92,9 @@ Partial Public Class MainForm2
         End Try
     End Function
     Private Sub MainForm2_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing this form ends the whole application, including other open forms.
-        Application.Exit()
+        ' Closing this form ends the whole application, including other open forms. A closing
+        ' that Application.Exit itself raises does not call it again.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
 
     End Sub
     Function NextEvenRandom() As Integer

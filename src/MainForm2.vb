@@ -107,6 +107,49 @@ Partial Public Class MainForm2
         ' The timer fires once, then stops itself.
         TertiaryTimer.Stop()
     End Sub
+    Private Sub MainForm2_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+        ' Each folder under ConfigValueIb is listed by those of its movie paths that exist.
+        For Each folder As String In IO.Directory.GetDirectories(UpdateHelper.ConfigValueIb.TrimEnd("\"c))
+            Dim name As String = IO.Path.GetFileName(folder)
+            Dim found() As String = Array.FindAll(MoviePaths(name), AddressOf IO.File.Exists)
+            FileList.Items.AddRange(found)
+            If found.Length > 0 Then PathComboBox.Items.Add(name)
+        Next
+        IsLoaded = True
+    End Sub
+    ' The main.swf and alive.swf paths of a movie, built as Refresh builds them.
+    Function MoviePaths(ByVal name As String) As String()
+        Return {UpdateHelper.ConfigValueIb & name & "\Player\" & name & "\main.swf",
+                Regex.Replace(UpdateHelper.ConfigValueIb, "\w+:", "alive ") & name & "\Player\" & name & "\alive.swf"}
+    End Function
+    Private Sub OpenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenMenuItem.Click
+        Try
+            FileList.SelectedIndex = -1
+            Dim Pliqs() As String = MoviePaths(PathComboBox.Text)
+            Dim lista As ListBox = Me.FileList
+            If PathComboBox.Text = Nothing Then
+                MsgBox("Wpisz adres URL multimedium!")
+            ElseIf lista.Items.Contains(Pliqs(0)) OrElse lista.Items.Contains(Pliqs(1)) Then
+                ' main.swf is taken first, as in Refresh.
+                lista.SelectedItem = If(lista.Items.Contains(Pliqs(0)), Pliqs(0), Pliqs(1))
+                Dim Movie As New AxShockwaveFlashObjects.AxShockwaveFlash
+                AddHandler Movie.FlashCall, AddressOf ShockwaveFlash1_FlashCall
+                Movie.Dock = DockStyle.Fill
+                Dim Page As New TabPage(PathComboBox.Text)
+                Page.Controls.Add(Movie)
+                PageTabs.TabPages.Add(Page)
+                PageTabs.SelectedTab = Page
+                Movie.LoadMovie(0, CStr(lista.SelectedItem))
+                ' The counter goes up once for every tab opened.
+                UpdateHelper.AttemptCountSb = UpdateHelper.AttemptCountSb + 1
+            Else
+                lista.SelectedIndex = -1
+                MsgBox("Podaj poprawny plik multimedialny!")
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
     Private Sub RefreshToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RefreshMenuItem.Click
         Try
             Dim CPlay = PageTabs.SelectedTab.Text ' Sprawdzanie karta 

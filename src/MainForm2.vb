@@ -259,19 +259,19 @@ Partial Public Class MainForm2
         Dim rng As New Random()
         Dim result As New System.Text.StringBuilder
         ' Next(1, 4) returns 1..3 and the loop starts at 0, so it yields 2 to 4 letters. Next(65,
-        ' 90) excludes 90, so the letters run from "A" to "Y" and never include "Z".
+        ' 91) excludes 91, so the letters run from "A" to "Z".
         For i As Integer = 0 To rng.Next(1, 4)
-            result.Append(Chr(rng.Next(65, 90)))
+            result.Append(Chr(rng.Next(65, 91)))
         Next
         Return result.ToString
     End Function
     Function RandomUpperLettersOfLength(ByVal Lenght As Integer) As String
         Dim rng As New Random()
         Dim result As New System.Text.StringBuilder
-        ' The loop runs from 0 to Lenght inclusive, so Lenght = 5 yields 6 letters, and a negative
-        ' value yields an empty string.
-        For i As Integer = 0 To Lenght
-            result.Append(Chr(rng.Next(65, 90)))
+        ' The loop runs Lenght times, so Lenght = 5 yields 5 letters from "A" to "Z", and zero or a
+        ' negative value yields an empty string.
+        For i As Integer = 0 To Lenght - 1
+            result.Append(Chr(rng.Next(65, 91)))
         Next
         Return result.ToString
     End Function

@@ -49,7 +49,7 @@ Friend NotInheritable Class AppSettings
      Global.System.Configuration.DefaultSettingValueAttribute("English")> _
     Public WriteOnly Property Language() As String
         Set(value As String)
-            Me("LangSelect") = value
+            Me("Language") = value
         End Set
     End Property
 
@@ -57,7 +57,7 @@ Friend NotInheritable Class AppSettings
      Global.System.Configuration.DefaultSettingValueAttribute("")> _
     Public WriteOnly Property Title() As String
         Set(value As String)
-            Me("LastWindowState") = value
+            Me("Title") = value
         End Set
     End Property
 
@@ -65,10 +65,10 @@ Friend NotInheritable Class AppSettings
      Global.System.Configuration.DefaultSettingValueAttribute("True")> _
     Public Property IsEnabled() As Boolean
         Get
-            Return CType(Me("EffectsEnabled"), Boolean)
+            Return CType(Me("IsEnabled"), Boolean)
         End Get
         Set(value As Boolean)
-            Me("EffectsEnabled") = value
+            Me("IsEnabled") = value
         End Set
     End Property
 
@@ -76,10 +76,10 @@ Friend NotInheritable Class AppSettings
      Global.System.Configuration.DefaultSettingValueAttribute("-")> _
     Public Property Separator() As String
         Get
-            Return CType(Me("EffectSelect"), String)
+            Return CType(Me("Separator"), String)
         End Get
         Set(value As String)
-            Me("EffectSelect") = value
+            Me("Separator") = value
         End Set
     End Property
 End Class

@@ -28,4 +28,14 @@ Public Class HelperTests
     Public Sub SplashBackgroundIsThere()
         Assert.IsType(Of System.Drawing.Bitmap)(ImageResources.PictureJ)
     End Sub
+
+    <Fact>
+    Public Sub RandomUpperLettersOfLengthGivesThatManyLettersFromAToZ()
+        Using form As New MainForm2
+            Dim letters As String = String.Concat(Enumerable.Range(0, 200).Select(Function(i) form.RandomUpperLettersOfLength(5)))
+            Assert.Equal(1000, letters.Length)
+            Assert.All(letters, Sub(c) Assert.InRange(c, "A"c, "Z"c))
+            Assert.Contains("Z", letters)
+        End Using
+    End Sub
 End Class

@@ -125,13 +125,13 @@ Partial Public Class MainForm2
     Private Sub OpenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenMenuItem.Click
         Try
             FileList.SelectedIndex = -1
-            Dim Pliqs() As String = MoviePaths(PathComboBox.Text)
             Dim lista As ListBox = Me.FileList
+            ' main.swf is taken first, as in Refresh.
+            Dim Pliq As String = Array.Find(MoviePaths(PathComboBox.Text), Function(path) lista.Items.Contains(path))
             If PathComboBox.Text = Nothing Then
                 MsgBox("Wpisz adres URL multimedium!")
-            ElseIf lista.Items.Contains(Pliqs(0)) OrElse lista.Items.Contains(Pliqs(1)) Then
-                ' main.swf is taken first, as in Refresh.
-                lista.SelectedItem = If(lista.Items.Contains(Pliqs(0)), Pliqs(0), Pliqs(1))
+            ElseIf Pliq IsNot Nothing Then
+                lista.SelectedItem = Pliq
                 Dim Movie As New AxShockwaveFlashObjects.AxShockwaveFlash
                 AddHandler Movie.FlashCall, AddressOf ShockwaveFlash1_FlashCall
                 Movie.Dock = DockStyle.Fill
@@ -139,7 +139,7 @@ Partial Public Class MainForm2
                 Page.Controls.Add(Movie)
                 PageTabs.TabPages.Add(Page)
                 PageTabs.SelectedTab = Page
-                Movie.LoadMovie(0, CStr(lista.SelectedItem))
+                Movie.LoadMovie(0, Pliq)
                 ' The counter goes up once for every tab opened.
                 UpdateHelper.AttemptCountSb = UpdateHelper.AttemptCountSb + 1
             Else

@@ -18,7 +18,7 @@ Partial Public Class MainForm2
 
         Return serial
     End Function
-    Friend Function GetWmiObjectValue(Optional ByVal drive As String = "C") As String
+    Friend Function GetWmiObjectValue(Optional ByVal drive As String = "C:") As String
         Dim mo As New ManagementObject(String.Format("Win32_LogicalDisk.DeviceID=""{0}""", drive))
 
         mo.Get()
@@ -162,7 +162,7 @@ Partial Public Class MainForm2
             Dim Pliq As String = UpdateHelper.ConfigValueIb & PageTabs.SelectedTab.Text & "\Player\" & PageTabs.SelectedTab.Text & "\main.swf"
             ' Each "word:" run is replaced with "alive ", so a value like "C:\x\" becomes "alive
             ' \x\".
-            Dim Pliq2 As String = Regex.Replace(UpdateHelper.ConfigValueIb, "\w+:", "alive ") & PathComboBox.Text & "\Player\" & PathComboBox.Text & "\alive.swf"
+            Dim Pliq2 As String = Regex.Replace(UpdateHelper.ConfigValueIb, "\w+:", "alive ") & PageTabs.SelectedTab.Text & "\Player\" & PageTabs.SelectedTab.Text & "\alive.swf"
             Dim lista As ListBox = Me.FileList
             If PathComboBox.Text = Nothing Then
                 MsgBox("Wpisz adres URL multimedium!")
@@ -185,7 +185,7 @@ Partial Public Class MainForm2
                         CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).LoadMovie(0, Pliq)
 
                     Catch ex As Exception
-
+                        MsgBox(ex.Message)
                     End Try
                 ElseIf (lista.Items.Contains(Pliq2)) Then
 
@@ -203,7 +203,7 @@ Partial Public Class MainForm2
                         CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).LoadMovie(0, Pliq2)
 
                     Catch ex As Exception
-
+                        MsgBox(ex.Message)
                     End Try
                 Else
                     lista.SelectedIndex = -1

@@ -12,7 +12,7 @@ Public Class MachineIdentityTests
             "[win32_networkadapterconfiguration]", "ipenabled=True", "MacAddress=AA:BB:CC:DD:EE:FF",
             "[Win32_BaseBoard]", "SerialNumber=FIRST",
             "[Win32_BaseBoard]", "SerialNumber=LAST",
-            "[Win32_LogicalDisk]", "DeviceID=C", "VolumeSerialNumber=1A2B3C4D"})
+            "[Win32_LogicalDisk]", "DeviceID=C:", "VolumeSerialNumber=1A2B3C4D"})
         Environment.SetEnvironmentVariable("WMI_REPOSITORY", repository)
     End Sub
 
@@ -32,8 +32,8 @@ Public Class MachineIdentityTests
     End Sub
 
     <Fact>
-    Public Sub GetWmiObjectValueFindsDriveOrThrows()
-        Assert.Equal("1A2B3C4D", form.GetWmiObjectValue("C"))
+    Public Sub GetWmiObjectValueFindsDefaultDriveOrThrows()
+        Assert.Equal("1A2B3C4D", form.GetWmiObjectValue())
         Assert.Throws(Of ManagementException)(Function() form.GetWmiObjectValue("Z"))
     End Sub
 

@@ -55,6 +55,13 @@ Public Class MovieTabTests
         Dim reloaded = CType(form.PageTabs.SelectedTab.Controls(0), AxShockwaveFlash)
         Assert.NotSame(movie, reloaded)
         Assert.Equal(movie.Movie, reloaded.Movie)
+        ' The tab's own movie is reloaded, whatever name PathComboBox holds.
+        form.FileList.Items.Add(root & "\promo\Player\promo\alive.swf")
+        form.PathComboBox.Text = "demo"
+        form.OpenMenuItem.PerformClick()
+        form.PathComboBox.Text = "promo"
+        form.RefreshMenuItem.PerformClick()
+        Assert.Equal(root & "\demo\Player\demo\alive.swf", CType(form.PageTabs.SelectedTab.Controls(0), AxShockwaveFlash).Movie)
     End Sub
 
     <Fact>

@@ -117,7 +117,8 @@ Partial Public Class MainForm2
         Next
         IsLoaded = True
     End Sub
-    ' The main.swf and alive.swf paths of a movie, built as Refresh builds them.
+    ' The main.swf and alive.swf paths of a movie. For alive.swf, each "word:" run is replaced with
+    ' "alive ", so a value like "C:\x\" becomes "alive \x\".
     Function MoviePaths(ByVal name As String) As String()
         Return {UpdateHelper.ConfigValueIb & name & "\Player\" & name & "\main.swf",
                 Regex.Replace(UpdateHelper.ConfigValueIb, "\w+:", "alive ") & name & "\Player\" & name & "\alive.swf"}
@@ -143,7 +144,6 @@ Partial Public Class MainForm2
                 ' The counter goes up once for every tab opened.
                 UpdateHelper.AttemptCountSb = UpdateHelper.AttemptCountSb + 1
             Else
-                lista.SelectedIndex = -1
                 MsgBox("Podaj poprawny plik multimedialny!")
             End If
         Catch ex As Exception
@@ -159,10 +159,9 @@ Partial Public Class MainForm2
                 Exit Sub
             End If
             FileList.SelectedIndex = -1
-            Dim Pliq As String = UpdateHelper.ConfigValueIb & PageTabs.SelectedTab.Text & "\Player\" & PageTabs.SelectedTab.Text & "\main.swf"
-            ' Each "word:" run is replaced with "alive ", so a value like "C:\x\" becomes "alive
-            ' \x\".
-            Dim Pliq2 As String = Regex.Replace(UpdateHelper.ConfigValueIb, "\w+:", "alive ") & PageTabs.SelectedTab.Text & "\Player\" & PageTabs.SelectedTab.Text & "\alive.swf"
+            Dim Paths() As String = MoviePaths(PageTabs.SelectedTab.Text)
+            Dim Pliq As String = Paths(0)
+            Dim Pliq2 As String = Paths(1)
             Dim lista As ListBox = Me.FileList
             If PathComboBox.Text = Nothing Then
                 MsgBox("Wpisz adres URL multimedium!")

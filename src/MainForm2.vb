@@ -108,8 +108,8 @@ Partial Public Class MainForm2
         TertiaryTimer.Stop()
     End Sub
     Private Sub MainForm2_Load(sender As Object, e As System.EventArgs) Handles Me.Load
-        ' Each folder under ConfigValueIb is listed by those of its movie paths that exist.
-        For Each folder As String In IO.Directory.GetDirectories(UpdateHelper.ConfigValueIb.TrimEnd("\"c))
+        ' Each folder under MoviesFolder is listed by those of its movie paths that exist.
+        For Each folder As String In IO.Directory.GetDirectories(UpdateHelper.MoviesFolder.TrimEnd("\"c))
             Dim name As String = IO.Path.GetFileName(folder)
             Dim found() As String = Array.FindAll(MoviePaths(name), AddressOf IO.File.Exists)
             FileList.Items.AddRange(found)
@@ -120,8 +120,8 @@ Partial Public Class MainForm2
     ' The main.swf and alive.swf paths of a movie. For alive.swf, each "word:" run is replaced with
     ' "alive ", so a value like "C:\x\" becomes "alive \x\".
     Function MoviePaths(ByVal name As String) As String()
-        Return {UpdateHelper.ConfigValueIb & name & "\Player\" & name & "\main.swf",
-                Regex.Replace(UpdateHelper.ConfigValueIb, "\w+:", "alive ") & name & "\Player\" & name & "\alive.swf"}
+        Return {UpdateHelper.MoviesFolder & name & "\Player\" & name & "\main.swf",
+                Regex.Replace(UpdateHelper.MoviesFolder, "\w+:", "alive ") & name & "\Player\" & name & "\alive.swf"}
     End Function
     Private Sub OpenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenMenuItem.Click
         Try
@@ -142,7 +142,7 @@ Partial Public Class MainForm2
                 PageTabs.SelectedTab = Page
                 Movie.LoadMovie(0, Pliq)
                 ' The counter goes up once for every tab opened.
-                UpdateHelper.AttemptCountSb = UpdateHelper.AttemptCountSb + 1
+                UpdateHelper.OpenTabCount = UpdateHelper.OpenTabCount + 1
             Else
                 MsgBox("Podaj poprawny plik multimedialny!")
             End If
@@ -230,7 +230,7 @@ Partial Public Class MainForm2
                     PageTabs.TabPages.RemoveAt(PageTabs.SelectedIndex)
                     PageTabs.SelectTab(PageTabs.TabPages.Count - 1)
                     ' The counter goes down once for every tab closed.
-                    UpdateHelper.AttemptCountSb = UpdateHelper.AttemptCountSb - 1
+                    UpdateHelper.OpenTabCount = UpdateHelper.OpenTabCount - 1
                 Else
                     Try
                         Dim Alive As AxShockwaveFlashObjects.AxShockwaveFlash = CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash)
@@ -244,7 +244,7 @@ Partial Public Class MainForm2
                         PageTabs.TabPages.RemoveAt(PageTabs.SelectedIndex)
                         ' After removal, the last remaining tab is selected.
                         PageTabs.SelectTab(PageTabs.TabPages.Count - 1)
-                        UpdateHelper.AttemptCountSb = UpdateHelper.AttemptCountSb - 1
+                        UpdateHelper.OpenTabCount = UpdateHelper.OpenTabCount - 1
                     Catch ex As Exception
 
                     End Try

@@ -1,6 +1,6 @@
 Module UpdateHelper
     ' The folder that holds the movie folders, each laid out as <name>\Player\<name>\main.swf.
-    Public ConfigValueIb As String = CurDir() & "\"
+    Public MoviesFolder As String = CurDir() & "\"
     ' The number of movie tabs opened: Open counts it up, Close counts it down.
-    Public AttemptCountSb As Integer
+    Public OpenTabCount As Integer
 End Module

@@ -13,8 +13,8 @@ Public Class MovieTabTests
             IO.Directory.CreateDirectory(IO.Path.Combine(root, name, "Player", name))
             IO.File.WriteAllBytes(IO.Path.Combine(root, name, "Player", name, If(name = "intro", "main.swf", "alive.swf")), {})
         Next
-        UpdateHelper.ConfigValueIb = root & "\"
-        UpdateHelper.AttemptCountSb = 0
+        UpdateHelper.MoviesFolder = root & "\"
+        UpdateHelper.OpenTabCount = 0
         form.Show()
     End Sub
 
@@ -42,7 +42,7 @@ Public Class MovieTabTests
         Dim movie As AxShockwaveFlash = OpenIntro()
         Assert.Equal("intro", form.PageTabs.SelectedTab.Text)
         Assert.Equal(root & "\intro\Player\intro\main.swf", movie.Movie)
-        Assert.Equal(1, UpdateHelper.AttemptCountSb)
+        Assert.Equal(1, UpdateHelper.OpenTabCount)
     End Sub
 
     <Fact>
@@ -77,7 +77,7 @@ Public Class MovieTabTests
         form.CloseMenuItem.PerformClick()
         form.CloseMenuItem.PerformClick()
         Assert.Equal({"Domyślny"}, form.PageTabs.TabPages.Cast(Of TabPage).Select(Function(page) page.Text))
-        Assert.Equal(0, UpdateHelper.AttemptCountSb)
+        Assert.Equal(0, UpdateHelper.OpenTabCount)
     End Sub
 
     <Fact>

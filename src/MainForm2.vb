@@ -126,13 +126,12 @@ Partial Public Class MainForm2
     Private Sub OpenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenMenuItem.Click
         Try
             FileList.SelectedIndex = -1
-            Dim lista As ListBox = Me.FileList
             ' main.swf is taken first, as in Refresh.
-            Dim Pliq As String = Array.Find(MoviePaths(PathComboBox.Text), Function(path) lista.Items.Contains(path))
+            Dim moviePath As String = Array.Find(MoviePaths(PathComboBox.Text), Function(path) FileList.Items.Contains(path))
             If PathComboBox.Text = Nothing Then
                 MsgBox("Wpisz adres URL multimedium!")
-            ElseIf Pliq IsNot Nothing Then
-                lista.SelectedItem = Pliq
+            ElseIf moviePath IsNot Nothing Then
+                FileList.SelectedItem = moviePath
                 Dim Movie As New AxShockwaveFlashObjects.AxShockwaveFlash
                 AddHandler Movie.FlashCall, AddressOf ShockwaveFlash1_FlashCall
                 Movie.Dock = DockStyle.Fill
@@ -140,7 +139,7 @@ Partial Public Class MainForm2
                 Page.Controls.Add(Movie)
                 PageTabs.TabPages.Add(Page)
                 PageTabs.SelectedTab = Page
-                Movie.LoadMovie(0, Pliq)
+                Movie.LoadMovie(0, moviePath)
                 ' The counter goes up once for every tab opened.
                 UpdateHelper.OpenTabCount = UpdateHelper.OpenTabCount + 1
             Else
@@ -152,43 +151,40 @@ Partial Public Class MainForm2
     End Sub
     Private Sub RefreshToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RefreshMenuItem.Click
         Try
-            Dim CPlay = PageTabs.SelectedTab.Text ' Sprawdzanie karta 
             ' The default tab has no movie to reload.
-            If CPlay = "Domyślny" Then
+            If PageTabs.SelectedTab.Text = "Domyślny" Then ' Sprawdzanie karta
 
                 Exit Sub
             End If
             FileList.SelectedIndex = -1
             Dim Paths() As String = MoviePaths(PageTabs.SelectedTab.Text)
-            Dim Pliq As String = Paths(0)
-            Dim Pliq2 As String = Paths(1)
-            Dim lista As ListBox = Me.FileList
+            Dim mainPath As String = Paths(0)
+            Dim alivePath As String = Paths(1)
             If PathComboBox.Text = Nothing Then
                 MsgBox("Wpisz adres URL multimedium!")
             Else
-                If (lista.Items.Contains(Pliq)) Then
-                    lista.SelectedItem = Pliq
+                If (FileList.Items.Contains(mainPath)) Then
+                    FileList.SelectedItem = mainPath
                     Try
                         ' Clear only detaches controls, so the old Flash control is disposed first
                         ' to release it.
                         CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).Dispose()
                         PageTabs.SelectedTab.Controls.Clear()
-                        Dim Alive As New AxShockwaveFlashObjects.AxShockwaveFlash
+                        Dim Movie As New AxShockwaveFlashObjects.AxShockwaveFlash
                         ' A new control instance needs the FlashCall handler attached again.
-                        AddHandler Alive.FlashCall, AddressOf ShockwaveFlash1_FlashCall ' zdarzenie odbieranie info flashowe
-                        Alive.Dock = DockStyle.Fill
-                        PageTabs.SelectedTab.Controls.Add(Alive)
-                        Dim posixfile = Pliq
-                        Alive.LoadMovie(0, posixfile)
+                        AddHandler Movie.FlashCall, AddressOf ShockwaveFlash1_FlashCall ' zdarzenie odbieranie info flashowe
+                        Movie.Dock = DockStyle.Fill
+                        PageTabs.SelectedTab.Controls.Add(Movie)
+                        Movie.LoadMovie(0, mainPath)
                         ' After Clear and Add, Controls(0) is the new control.
-                        CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).LoadMovie(0, Pliq)
+                        CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).LoadMovie(0, mainPath)
 
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try
-                ElseIf (lista.Items.Contains(Pliq2)) Then
+                ElseIf (FileList.Items.Contains(alivePath)) Then
 
-                    lista.SelectedItem = Pliq2
+                    FileList.SelectedItem = alivePath
                     Try
                         CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).Dispose()
                         PageTabs.SelectedTab.Controls.Clear()
@@ -197,20 +193,18 @@ Partial Public Class MainForm2
                         AddHandler Movie.FlashCall, AddressOf ShockwaveFlash1_FlashCall
                         Movie.Dock = DockStyle.Fill
                         PageTabs.SelectedTab.Controls.Add(Movie)
-                        Dim posixfile As String = Pliq2
-                        Movie.LoadMovie(0, posixfile)
-                        CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).LoadMovie(0, Pliq2)
+                        Movie.LoadMovie(0, alivePath)
+                        CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).LoadMovie(0, alivePath)
 
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try
                 Else
-                    lista.SelectedIndex = -1
+                    FileList.SelectedIndex = -1
                     MsgBox("Podaj poprawny plik multimedialny!")
                 End If
 
             End If
-            lista = Nothing
         Catch ex As Exception
 
         End Try
@@ -225,21 +219,18 @@ Partial Public Class MainForm2
         ' The last remaining tab is never closed.
         If PageTabs.TabPages.Count <> 1 Then
             Try
-                Dim close As String = PageTabs.SelectedTab.Text
-                If close = "Domyślny" Then
+                If PageTabs.SelectedTab.Text = "Domyślny" Then
                     PageTabs.TabPages.RemoveAt(PageTabs.SelectedIndex)
                     PageTabs.SelectTab(PageTabs.TabPages.Count - 1)
                     ' The counter goes down once for every tab closed.
                     UpdateHelper.OpenTabCount = UpdateHelper.OpenTabCount - 1
                 Else
                     Try
-                        Dim Alive As AxShockwaveFlashObjects.AxShockwaveFlash = CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash)
-                        Alive.Movie = "Player\Blank.swf"
-                        Dim BlankPlayer As AxShockwaveFlashObjects.AxShockwaveFlash = CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash)
-                        BlankPlayer.LoadMovie(0, "")
-                        Dim SkinPlayer As AxShockwaveFlashObjects.AxShockwaveFlash = CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash)
-                        SkinPlayer.LoadMovie(0, (CurDir() + "\Player\Blank.swf"))
-                        CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash).Dispose()
+                        Dim Movie As AxShockwaveFlashObjects.AxShockwaveFlash = CType(PageTabs.SelectedTab.Controls(0), AxShockwaveFlashObjects.AxShockwaveFlash)
+                        Movie.Movie = "Player\Blank.swf"
+                        Movie.LoadMovie(0, "")
+                        Movie.LoadMovie(0, CurDir() + "\Player\Blank.swf")
+                        Movie.Dispose()
                         PageTabs.SelectedTab.Controls.Clear()
                         PageTabs.TabPages.RemoveAt(PageTabs.SelectedIndex)
                         ' After removal, the last remaining tab is selected.

@@ -23,9 +23,7 @@ Partial Public Class MainForm2
 
         mo.Get()
 
-        Dim i = mo("VolumeSerialNumber").ToString
-
-        Return i
+        Return mo("VolumeSerialNumber").ToString
     End Function
     Friend Function GetWmiValue() As String
         Dim search As New SelectQuery("Select * from Win32_BaseBoard")
@@ -46,18 +44,18 @@ Partial Public Class MainForm2
     Friend Function GetMacAddress() As String
         Dim mc As New ManagementClass("Win32_NetworkAdapterConfiguration")
         Dim moc As ManagementObjectCollection = mc.GetInstances()
-        Dim MACAddress As [String] = [String].Empty
+        Dim MACAddress As String = String.Empty
 
         For Each mo As ManagementObject In moc
 
             ' Only the first adapter with IP enabled supplies the address.
-            If MACAddress.Equals([String].Empty) Then
+            If MACAddress.Equals(String.Empty) Then
                 If CBool(mo("IPEnabled")) Then MACAddress = mo("MacAddress").ToString()
                 mo.Dispose()
             End If
 
             ' Colons are stripped, so "AA:BB:CC:DD:EE:FF" becomes "AABBCCDDEEFF".
-            MACAddress = MACAddress.Replace(":", [String].Empty)
+            MACAddress = MACAddress.Replace(":", String.Empty)
 
         Next
 

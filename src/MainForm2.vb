@@ -253,12 +253,12 @@ Partial Public Class MainForm2
         Next
         Return result.ToString
     End Function
-    Function RandomUpperLettersOfLength(ByVal Lenght As Integer) As String
+    Function RandomUpperLettersOfLength(ByVal length As Integer) As String
         Dim rng As New Random()
         Dim result As New System.Text.StringBuilder
-        ' The loop runs Lenght times, so Lenght = 5 yields 5 letters from "A" to "Z", and zero or a
+        ' The loop runs length times, so length = 5 yields 5 letters from "A" to "Z", and zero or a
         ' negative value yields an empty string.
-        For i As Integer = 0 To Lenght - 1
+        For i As Integer = 0 To length - 1
             result.Append(Chr(rng.Next(65, 91)))
         Next
         Return result.ToString
